@@ -1,0 +1,44 @@
+Public Class CTC_for_GRX
+
+    Private Sub LaunchApp_Click(sender As Object, e As EventArgs)
+        Process.Start("")
+    End Sub
+
+
+    Private Sub CheckforUpdates_Click(sender As Object, e As EventArgs) Handles CheckforUpdates.Click
+
+        'Read the latest version number from the versions file
+        Dim status As String
+        ' Any network or XML failure lands in the Catch and shows one generic message.
+        Try
+            Dim oXml As New System.Xml.XmlTextReader("http://www.palette-tools.example/versions.xml")
+            oXml.DtdProcessing = System.Xml.DtdProcessing.Ignore
+            Do While oXml.Read()
+                Select Case oXml.NodeType
+                    Case System.Xml.XmlNodeType.Element
+                        ' If several CTC elements appear, the last one read sets status.
+                        If oXml.Name = "CTC" Then status = "CTC for GRX - v" & oXml.ReadInnerXml.ToString
+                End Select
+            Loop
+            ' Matches only when the form caption equals exactly "CTC for GRX - v" plus the version
+            ' text from the file.
+            If Me.Text = status Then
+                MsgBox("Version is up to date.")
+            Else
+                MsgBox(status & " is now available. More information and donwloads are available at: www.palette-tools.example/updates")
+            End If
+        Catch ex As Exception
+            MsgBox("ERROR: Unable to check for updates.")
+        End Try
+
+
+    End Sub
+
+    Private Sub UserGuide_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UserGuide.Click
+        Process.Start("http://www.palette-tools.example/user-guide.html")
+    End Sub
+
+    Private Sub GetSupport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetSupport.Click
+        Process.Start("http://www.palette-tools.example/support.html")
+    End Sub
+End Class
