@@ -28,6 +28,7 @@ Partial Class CTC_for_GRX
         Me.GetSupport = New System.Windows.Forms.Button()
         Me.UserGuide = New System.Windows.Forms.Button()
         Me.pic2 = New System.Windows.Forms.PictureBox()
+        Me.LaunchApp = New System.Windows.Forms.Button()
         CType(Me.pic2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -67,6 +68,15 @@ Partial Class CTC_for_GRX
         Me.UserGuide.Text = "User Guide"
         Me.UserGuide.UseVisualStyleBackColor = True
         '
+        'LaunchApp
+        '
+        Me.LaunchApp.Location = New System.Drawing.Point(12, 278)
+        Me.LaunchApp.Name = "LaunchApp"
+        Me.LaunchApp.Size = New System.Drawing.Size(145, 33)
+        Me.LaunchApp.TabIndex = 19
+        Me.LaunchApp.Text = "Launch App"
+        Me.LaunchApp.UseVisualStyleBackColor = True
+        '
         'pic2
         '
         Me.pic2.Image = CType(resources.GetObject("pic2.Image"), System.Drawing.Image)
@@ -89,6 +99,7 @@ Partial Class CTC_for_GRX
         Me.Controls.Add(Me.GetSupport)
         Me.Controls.Add(Me.UserGuide)
         Me.Controls.Add(Me.pic2)
+        Me.Controls.Add(Me.LaunchApp)
         Me.Font = New System.Drawing.Font("Arial", 9.75!)
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "CTC_for_GRX"
@@ -103,4 +114,5 @@ Partial Class CTC_for_GRX
     Friend WithEvents GetSupport As System.Windows.Forms.Button
     Friend WithEvents UserGuide As System.Windows.Forms.Button
     Friend WithEvents pic2 As System.Windows.Forms.PictureBox
+    Friend WithEvents LaunchApp As System.Windows.Forms.Button
 End Class

@@ -1,7 +1,7 @@
 Public Class CTC_for_GRX
 
-    Private Sub LaunchApp_Click(sender As Object, e As EventArgs)
-        Process.Start("")
+    Private Sub LaunchApp_Click(sender As Object, e As EventArgs) Handles LaunchApp.Click
+        Color_Table_Builder.Show()
     End Sub
 
 

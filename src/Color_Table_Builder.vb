@@ -26,7 +26,7 @@ Public Class Color_Table_Builder
 
     Private Sub Color_Table_Builder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.TopMost = False
-        StartUp.Hide()
+        CTC_for_GRX.Hide()
     End Sub
 
     Private Sub Publish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Publish.Click
