@@ -103,7 +103,7 @@ Partial Class CTC_for_GRX
         Me.Font = New System.Drawing.Font("Arial", 9.75!)
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "CTC_for_GRX"
-        Me.Text = "CTC_for_GRX"
+        Me.Text = "CTC for GRX - v1.0"
         CType(Me.pic2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

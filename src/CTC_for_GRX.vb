@@ -20,8 +20,7 @@ Public Class CTC_for_GRX
                         If oXml.Name = "CTC" Then status = "CTC for GRX - v" & oXml.ReadInnerXml.ToString
                 End Select
             Loop
-            ' Matches only when the form caption equals exactly "CTC for GRX - v" plus the version
-            ' text from the file.
+            ' The form caption names the running version the same way: "CTC for GRX - v1.0".
             If Me.Text = status Then
                 MsgBox("Version is up to date.")
             Else
