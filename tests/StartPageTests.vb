@@ -18,19 +18,16 @@ Public Class StartTests
         OnUiThread(
             Sub()
                 Dim seen As New List(Of String)
-                Dim watch As New Timer With {.Interval = 100}
-                AddHandler watch.Tick,
+                Dim splash As CTC_for_WeatherStudio.Splash = MyProject.Forms.Splash
+                AddHandler splash.VisibleChanged, Sub() If splash.Visible Then seen.Add("Splash " & splash.version.Text)
+                Dim startPage As CTC_for_WeatherStudio.CTC_for_GRX = MyProject.Forms.CTC_for_GRX
+                AddHandler startPage.Shown,
                     Sub()
-                        For Each shown As Form In Application.OpenForms
-                            If shown.Visible AndAlso Not seen.Contains(shown.Name) Then seen.Add(shown.Name)
-                        Next
-                        If MyProject.Forms.CTC_for_GRX.Visible AndAlso Not MyProject.Forms.Splash.Visible Then MyProject.Forms.CTC_for_GRX.Close()
+                        seen.Add(startPage.Text)
+                        startPage.Close()
                     End Sub
-                watch.Start()
-                Dim app As New MyApplication()
-                app.Run(New String() {})
-                watch.Dispose()
-                Assert.Equal({"Splash", "CTC_for_GRX"}, seen)
+                Call New MyApplication().Run(New String() {})
+                Assert.Equal({"Splash v1.0", "CTC for GRX - v1.0"}, seen)
             End Sub)
     End Sub
 End Class
