@@ -13,9 +13,9 @@ Public Class Color_Table_Builder
         'generate lines
         RGBA_String = R.Value & "," & G.Value & "," & B.Value & "," & A.Value
         RGBA2_String = R2.Value & "," & G2.Value & "," & B2.Value & "," & A2.Value
-        ' Checked gives "R,G,B,A|value", e.g. "255,255,255,255|0"; unchecked gives
+        ' Unchecked gives "R,G,B,A|value", e.g. "255,255,255,255|0"; checked gives
         ' "R,G,B,A;R2,G2,B2,A2|value|". Numbers are formatted with the current culture.
-        If Smoothing.Checked = True Then
+        If Smoothing.Checked = False Then
             ListBox1.Items.Add(RGBA_String & "|" & Value.Value)
         Else
             ListBox1.Items.Add(RGBA_String & ";" & RGBA2_String & "|" & Value.Value & "|")
@@ -131,9 +131,7 @@ Public Class Color_Table_Builder
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If ListBox1.SelectedIndex >= 0 Then
-            ' Remove deletes the first equal string, so with duplicate lines an earlier copy goes
-            ' instead of the selected one.
-            ListBox1.Items.Remove(ListBox1.SelectedItem)
+            ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
         Else
             MsgBox("Error: Please select a line first.")
         End If
