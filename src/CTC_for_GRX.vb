@@ -11,15 +11,16 @@ Public Class CTC_for_GRX
         Dim status As String
         ' Any network or XML failure lands in the Catch and shows one generic message.
         Try
-            Dim oXml As New System.Xml.XmlTextReader("http://www.palette-tools.example/versions.xml")
-            oXml.DtdProcessing = System.Xml.DtdProcessing.Ignore
-            Do While oXml.Read()
-                Select Case oXml.NodeType
-                    Case System.Xml.XmlNodeType.Element
-                        ' If several CTC elements appear, the last one read sets status.
-                        If oXml.Name = "CTC" Then status = "CTC for GRX - v" & oXml.ReadInnerXml.ToString
-                End Select
-            Loop
+            Using oXml As New System.Xml.XmlTextReader("http://www.palette-tools.example/versions.xml")
+                oXml.DtdProcessing = System.Xml.DtdProcessing.Ignore
+                Do While oXml.Read()
+                    Select Case oXml.NodeType
+                        Case System.Xml.XmlNodeType.Element
+                            ' If several CTC elements appear, the last one read sets status.
+                            If oXml.Name = "CTC" Then status = "CTC for GRX - v" & oXml.ReadInnerXml.ToString
+                    End Select
+                Loop
+            End Using
             ' The form caption names the running version the same way: "CTC for GRX - v1.0".
             If Me.Text = status Then
                 MsgBox("Version is up to date.")
