@@ -34,7 +34,7 @@ Public Class Color_Table_Builder
         ' Only the name is required; an empty list still publishes the name line.
         If FileName.Text.Length > 0 Then
             Try
-                Preview.PalFile.AppendText(FileName.Text & vbCrLf) 'add palette name
+                Preview.PalFile.Text = FileName.Text & vbCrLf 'add palette name
                 Dim i As Integer
                 For i = 0 To ListBox1.Items.Count - 1
                     Preview.PalFile.AppendText(ListBox1.Items(i) & vbCrLf) 'add color table values

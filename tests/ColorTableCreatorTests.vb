@@ -47,6 +47,8 @@ Public Class ColorTableCreatorTests
                 builder.Publish.PerformClick()
                 Assert.True(MyProject.Forms.Preview.Visible)
                 Assert.Equal("Storm" & vbCrLf & "0,0,0,255|1" & vbCrLf & "9,9,9,255;1,1,1,255|2|" & vbCrLf, MyProject.Forms.Preview.PalFile.Text)
+                builder.Publish.PerformClick()
+                Assert.Equal("Storm" & vbCrLf & "0,0,0,255|1" & vbCrLf & "9,9,9,255;1,1,1,255|2|" & vbCrLf, MyProject.Forms.Preview.PalFile.Text)
             End Sub)
     End Sub
 
