@@ -75,18 +75,22 @@ Public Class Color_Table_Builder
     End Sub
     Function MakeScreenShot() As Bitmap
         Try
-            ' Only the screen containing (0,0) is captured; a cursor on another monitor falls
-            ' outside the bitmap, and GetPixel throws.
-            Dim bounds AS Rectangle = Screen.GetBounds(Point.Empty)
+            ' The whole desktop is captured, every monitor included; the tick handlers shift the
+            ' cursor position by the desktop's top-left corner.
+            Dim bounds AS Rectangle = SystemInformation.VirtualScreen
             Dim bmp as Bitmap = New Bitmap(bounds.Width, bounds.Height)
 
             Using g AS Graphics = Graphics.FromImage(bmp)
-                g.CopyFromScreen(Point.Empty, Point.Empty, bounds.Size)
+                g.CopyFromScreen(bounds.Location, Point.Empty, bounds.Size)
             End Using
             Return bmp
         Catch ex As Exception
-            ' After the message this returns Nothing, so the tick handler fails and resets the
-            ' colour to black; the message repeats every 2 seconds until sampling stops.
+            ' Sampling stops, so the message shows once; this returns Nothing, so the tick handler
+            ' fails and resets the colour to black.
+            RGBA_timer.Stop()
+            RGBA2_timer.Stop()
+            RGBA_Cursor.Text = "Get from Cursor"
+            RGBA2_Cursor.Text = "Get from Cursor"
             MsgBox("Error capturing color. Please try again.")
         End Try
     End Function
@@ -95,8 +99,9 @@ Public Class Color_Table_Builder
         Try
             Dim CurrentBitmap As Drawing.Bitmap = MakeScreenShot()
             Dim CurrentPixel As Color
-            Dim CursorPosition As Point = Windows.Forms.Cursor.Position
+            Dim CursorPosition As Point = Windows.Forms.Cursor.Position - New Size(SystemInformation.VirtualScreen.Location)
             CurrentPixel = CurrentBitmap.GetPixel(CursorPosition.X, CursorPosition.Y)
+            CurrentBitmap.Dispose()
 
             ' Alpha is never sampled; A keeps its current value.
             R.Value = CType(CurrentPixel.R, Int32)
@@ -112,8 +117,9 @@ Public Class Color_Table_Builder
         Try
             Dim CurrentBitmap As Drawing.Bitmap = MakeScreenShot()
             Dim CurrentPixel As Color
-            Dim CursorPosition As Point = Windows.Forms.Cursor.Position
+            Dim CursorPosition As Point = Windows.Forms.Cursor.Position - New Size(SystemInformation.VirtualScreen.Location)
             CurrentPixel = CurrentBitmap.GetPixel(CursorPosition.X, CursorPosition.Y)
+            CurrentBitmap.Dispose()
 
             R2.Value = CType(CurrentPixel.R, Int32)
             G2.Value = CType(CurrentPixel.G, Int32)

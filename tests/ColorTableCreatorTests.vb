@@ -104,7 +104,7 @@ Public Class ColorTableCreatorTests
     End Sub
 
     <Fact>
-    Sub GetFromCursor_CopiesThePixelUnderTheCursorEachTickUntilClickedAgain()
+    Sub GetFromCursor_CopiesThePixelUnderTheCursorOnEitherMonitorEachTickUntilClickedAgain()
         OnUiThread(
             Sub()
                 Dim builder As CTC_for_WeatherStudio.Color_Table_Builder = MyProject.Forms.Color_Table_Builder
@@ -124,6 +124,12 @@ Public Class ColorTableCreatorTests
                 Wait(2500)
                 Assert.Equal("Get from Cursor", builder.RGBA_Cursor.Text)
                 Assert.Equal({10D, 20D, 30D, 10D, 20D, 30D}, {builder.R.Value, builder.G.Value, builder.B.Value, builder.R2.Value, builder.G2.Value, builder.B2.Value})
+                builder.Location = Screen.AllScreens(1).Bounds.Location + New Size(20, 20)
+                Wait(200)
+                Cursor.Position = builder.PointToScreen(New Point(builder.ListBox1.Left + 5, builder.ListBox1.Bottom + 5))
+                builder.RGBA_Cursor.PerformClick()
+                Wait(2500)
+                Assert.Equal({90D, 90D, 90D}, {builder.R.Value, builder.G.Value, builder.B.Value})
             End Sub)
     End Sub
 End Class
