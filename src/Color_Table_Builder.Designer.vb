@@ -57,7 +57,7 @@ Partial Class Color_Table_Builder
         Me.Value = New System.Windows.Forms.NumericUpDown()
         Me.Smoothing = New System.Windows.Forms.CheckBox()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Remove = New System.Windows.Forms.Button()
         CType(Me.B, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.A, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.G, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -385,21 +385,21 @@ Partial Class Color_Table_Builder
         Me.ListBox1.Size = New System.Drawing.Size(553, 220)
         Me.ListBox1.TabIndex = 30
         '
-        'Button1
+        'Remove
         '
-        Me.Button1.Location = New System.Drawing.Point(438, 169)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(128, 30)
-        Me.Button1.TabIndex = 31
-        Me.Button1.Text = "Remove Line"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Remove.Location = New System.Drawing.Point(438, 169)
+        Me.Remove.Name = "Remove"
+        Me.Remove.Size = New System.Drawing.Size(128, 30)
+        Me.Remove.TabIndex = 31
+        Me.Remove.Text = "Remove Line"
+        Me.Remove.UseVisualStyleBackColor = True
         '
         'Color_Table_Builder
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 18.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(577, 477)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Remove)
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.Smoothing)
         Me.Controls.Add(Me.Value)
@@ -468,5 +468,5 @@ Partial Class Color_Table_Builder
     Friend WithEvents Value As System.Windows.Forms.NumericUpDown
     Friend WithEvents Smoothing As System.Windows.Forms.CheckBox
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Remove As System.Windows.Forms.Button
 End Class

@@ -9,7 +9,7 @@ Public Class Color_Table_Builder
         RGBA2_preview.BackColor = Color.FromArgb(R2.Value, G2.Value, B2.Value)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Add.Click
+    Private Sub Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Add.Click
         'generate lines
         RGBA_String = R.Value & "," & G.Value & "," & B.Value & "," & A.Value
         RGBA2_String = R2.Value & "," & G2.Value & "," & B2.Value & "," & A2.Value
@@ -135,7 +135,7 @@ Public Class Color_Table_Builder
         End
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Remove.Click
         If ListBox1.SelectedIndex >= 0 Then
             ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
         Else

@@ -26,10 +26,10 @@ Public Class ColorTableCreatorTests
                 Dim builder As CTC_for_WeatherStudio.Color_Table_Builder = MyProject.Forms.Color_Table_Builder
                 builder.Show()
                 builder.ListBox1.Items.AddRange({"0,0,0,255|1", "9,9,9,255|2", "0,0,0,255|1"})
-                Assert.Equal("Error: Please select a line first.", MessageOf(builder.Button1))
+                Assert.Equal("Error: Please select a line first.", MessageOf(builder.Remove))
                 Assert.Equal(3, builder.ListBox1.Items.Count)
                 builder.ListBox1.SelectedIndex = 2
-                builder.Button1.PerformClick()
+                builder.Remove.PerformClick()
                 Assert.Equal({"0,0,0,255|1", "9,9,9,255|2"}, Lines(builder))
             End Sub)
     End Sub
