@@ -17,7 +17,7 @@ Public Class CTC_for_GRX
                     Select Case oXml.NodeType
                         Case System.Xml.XmlNodeType.Element
                             ' If several CTC elements appear, the last one read sets status.
-                            If oXml.Name = "CTC" Then status = "CTC for GRX - v" & oXml.ReadInnerXml.ToString
+                            If oXml.Name = "CTC" Then status = "CTC for GRX - v" & oXml.ReadInnerXml
                     End Select
                 Loop
             End Using

@@ -104,9 +104,9 @@ Public Class Color_Table_Builder
             CurrentBitmap.Dispose()
 
             ' Alpha is never sampled; A keeps its current value.
-            R.Value = CType(CurrentPixel.R, Int32)
-            G.Value = CType(CurrentPixel.G, Int32)
-            B.Value = CType(CurrentPixel.B, Int32)
+            R.Value = CurrentPixel.R
+            G.Value = CurrentPixel.G
+            B.Value = CurrentPixel.B
         Catch ex As Exception
             R.Value = 0
             G.Value = 0
@@ -121,9 +121,9 @@ Public Class Color_Table_Builder
             CurrentPixel = CurrentBitmap.GetPixel(CursorPosition.X, CursorPosition.Y)
             CurrentBitmap.Dispose()
 
-            R2.Value = CType(CurrentPixel.R, Int32)
-            G2.Value = CType(CurrentPixel.G, Int32)
-            B2.Value = CType(CurrentPixel.B, Int32)
+            R2.Value = CurrentPixel.R
+            G2.Value = CurrentPixel.G
+            B2.Value = CurrentPixel.B
         Catch ex As Exception
             R2.Value = 0
             G2.Value = 0

@@ -5,7 +5,7 @@ Public Class Preview
         ' Create SaveFileDialog
         Dim dlg As SaveFileDialog = New SaveFileDialog()
         ' Set file name and filter options.
-        dlg.FileName = CTC_for_WeatherStudio.Color_Table_Builder.FileName.Text.ToString
+        dlg.FileName = CTC_for_WeatherStudio.Color_Table_Builder.FileName.Text
         dlg.DefaultExt = "*.wspal"
         dlg.Filter = "WSV3 Color Palette |*.wspal"
 
