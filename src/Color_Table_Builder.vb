@@ -77,10 +77,10 @@ Public Class Color_Table_Builder
         Try
             ' The whole desktop is captured, every monitor included; the tick handlers shift the
             ' cursor position by the desktop's top-left corner.
-            Dim bounds AS Rectangle = SystemInformation.VirtualScreen
-            Dim bmp as Bitmap = New Bitmap(bounds.Width, bounds.Height)
+            Dim bounds As Rectangle = SystemInformation.VirtualScreen
+            Dim bmp As Bitmap = New Bitmap(bounds.Width, bounds.Height)
 
-            Using g AS Graphics = Graphics.FromImage(bmp)
+            Using g As Graphics = Graphics.FromImage(bmp)
                 g.CopyFromScreen(bounds.Location, Point.Empty, bounds.Size)
             End Using
             Return bmp
