@@ -46,9 +46,10 @@ Public Class ColorTableCreatorTests
                 builder.FileName.Text = "Storm"
                 builder.Publish.PerformClick()
                 Assert.True(MyProject.Forms.Preview.Visible)
-                Assert.Equal("Storm" & vbCrLf & "0,0,0,255|1" & vbCrLf & "9,9,9,255;1,1,1,255|2|" & vbCrLf, MyProject.Forms.Preview.PalFile.Text)
+                Dim table As String = "Storm" & vbCrLf & "0,0,0,255|1" & vbCrLf & "9,9,9,255;1,1,1,255|2|" & vbCrLf
+                Assert.Equal(table, MyProject.Forms.Preview.PalFile.Text)
                 builder.Publish.PerformClick()
-                Assert.Equal("Storm" & vbCrLf & "0,0,0,255|1" & vbCrLf & "9,9,9,255;1,1,1,255|2|" & vbCrLf, MyProject.Forms.Preview.PalFile.Text)
+                Assert.Equal(table, MyProject.Forms.Preview.PalFile.Text)
             End Sub)
     End Sub
 
@@ -111,7 +112,8 @@ Public Class ColorTableCreatorTests
                 builder.BackColor = Color.FromArgb(10, 20, 30)
                 builder.Show()
                 builder.Smoothing.Checked = True
-                Cursor.Position = builder.PointToScreen(New Point(builder.ListBox1.Left + 5, builder.ListBox1.Bottom + 5))
+                Dim pointAtTheForm As Action = Sub() Cursor.Position = builder.PointToScreen(New Point(builder.ListBox1.Left + 5, builder.ListBox1.Bottom + 5))
+                pointAtTheForm()
                 builder.RGBA_Cursor.PerformClick()
                 builder.RGBA2_Cursor.PerformClick()
                 Assert.Equal("Press Space Bar", builder.RGBA_Cursor.Text)
@@ -126,7 +128,7 @@ Public Class ColorTableCreatorTests
                 Assert.Equal({10D, 20D, 30D, 10D, 20D, 30D}, {builder.R.Value, builder.G.Value, builder.B.Value, builder.R2.Value, builder.G2.Value, builder.B2.Value})
                 builder.Location = Screen.AllScreens(1).Bounds.Location + New Size(20, 20)
                 Wait(200)
-                Cursor.Position = builder.PointToScreen(New Point(builder.ListBox1.Left + 5, builder.ListBox1.Bottom + 5))
+                pointAtTheForm()
                 builder.RGBA_Cursor.PerformClick()
                 Wait(2500)
                 Assert.Equal({90D, 90D, 90D}, {builder.R.Value, builder.G.Value, builder.B.Value})
